@@ -65,7 +65,7 @@ Public Class StartFrom
             ' Queries only while isCheck is True; the answer overwrites it, so False leaves the
             ' registration group on screen.
             If isCheck = True Then
-                isCheck = GetJsonData(String.Format("https://service-app.example/service/email/{0}", macGetLocal))
+                isCheck = GetJsonData(String.Format("{0}/service/email/{1}", ConfigurationManager.AppSettings("ServiceUrl"), macGetLocal))
                 If isCheck = False Then
                     gbDangKy.Visible = True
                     lbState.Text = "Bạn chưa đăng ký dùng chương trình này"
@@ -95,12 +95,13 @@ Public Class StartFrom
     End Function
 
     ''' <summary>
-    ''' Connects to a fixed mail server on port 25 and reads one reply line after connecting and
-    ''' after each of HELO, MAIL FROM and RCPT TO. The RCPT TO reply decides the result.
+    ''' Connects to the mail server set as MailServer and MailPort in the settings and reads one
+    ''' reply line after connecting and after each of HELO, MAIL FROM and RCPT TO. The RCPT TO
+    ''' reply decides the result.
     ''' </summary>
     Private Function verifyEmail(ByVal emailAddress As String) As Boolean
-        Dim mxserver As String = "gmail-smtp-in.l.google.com"
-        Dim port As Integer = 25
+        Dim mxserver As String = ConfigurationManager.AppSettings("MailServer")
+        Dim port As Integer = ConfigurationManager.AppSettings("MailPort")
         Dim ret As Boolean = False
         Try
             Dim client As TcpClient = New TcpClient(mxserver, port)
@@ -229,8 +230,8 @@ Public Class StartFrom
             ' The register button sends state 2 and the trial button sends state 3. The address,
             ' name, phone and email are URL-escaped so spaces and symbols survive the query
             ' string.
-            isCheck = GetJsonData(String.Format("https://service-app.example/service/addmail/{0}?state={1}&user={2}&name={3}&phone={4}&email={5}",
-                                                Uri.EscapeDataString(macGetLocal), 2, "demo_user", Uri.EscapeDataString(txtHoTen.Text.Trim()), Uri.EscapeDataString(txtPhone.Text.Trim()), Uri.EscapeDataString(txtEmail.Text.Trim())))
+            isCheck = GetJsonData(String.Format("{6}/service/addmail/{0}?state={1}&user={2}&name={3}&phone={4}&email={5}",
+                                                Uri.EscapeDataString(macGetLocal), 2, "demo_user", Uri.EscapeDataString(txtHoTen.Text.Trim()), Uri.EscapeDataString(txtPhone.Text.Trim()), Uri.EscapeDataString(txtEmail.Text.Trim()), ConfigurationManager.AppSettings("ServiceUrl")))
             ' A False answer leaves the form as it is and shows no message.
             If isCheck Then
                 lbState.Text = "Đã đăng ký thành công!"
@@ -251,8 +252,8 @@ Public Class StartFrom
                 Return
             End If
             ' Same request as registration except for state 3.
-            isCheck = GetJsonData(String.Format("https://service-app.example/service/addmail/{0}?state={1}&user={2}&name={3}&phone={4}&email={5}",
-                                                Uri.EscapeDataString(macGetLocal), 3, "demo_user", Uri.EscapeDataString(txtHoTen.Text.Trim()), Uri.EscapeDataString(txtPhone.Text.Trim()), Uri.EscapeDataString(txtEmail.Text.Trim())))
+            isCheck = GetJsonData(String.Format("{6}/service/addmail/{0}?state={1}&user={2}&name={3}&phone={4}&email={5}",
+                                                Uri.EscapeDataString(macGetLocal), 3, "demo_user", Uri.EscapeDataString(txtHoTen.Text.Trim()), Uri.EscapeDataString(txtPhone.Text.Trim()), Uri.EscapeDataString(txtEmail.Text.Trim()), ConfigurationManager.AppSettings("ServiceUrl")))
             If isCheck Then
                 lbState.Text = "Đã đăng ký thành công!"
                 Dim start As New Form1()
