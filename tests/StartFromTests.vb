@@ -66,6 +66,7 @@ Public Class StartFromTests
             StringAssert.EndsWith(form.LinkLabel1.Text, File.ReadAllText(opened).Trim())
         Finally
             Environment.SetEnvironmentVariable("PATH", searchPath)
+            Directory.Delete(folder, True)
         End Try
     End Sub
 
