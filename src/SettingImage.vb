@@ -18,7 +18,7 @@ Public Class SettingImage
             elemetImage.SetAttribute("height", txtHeight.Text.Trim())
             contentMail.Document.Body.AppendChild(elemetImage)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Lỗi thao tác", MessageBoxButtons.OK)
         End Try
     End Sub
 
@@ -38,6 +38,7 @@ Public Class SettingImage
             End If
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, "Lỗi thao tác", MessageBoxButtons.OK)
         End Try
     End Sub
 
