@@ -6,7 +6,7 @@ Public Class Form1
     Private Sub btnImage_Click(sender As Object, e As EventArgs) Handles btnImage.Click
         Dim setting As New SettingImage()
         If setting.ShowDialog() = DialogResult.OK Then
-            contentMail.Document.Body.InnerHtml += setting.elemetImage.OuterHtml
+            contentMail.Document.Body.InnerHtml += setting.elementImage.OuterHtml
         End If
     End Sub
 

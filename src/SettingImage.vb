@@ -3,20 +3,20 @@ Public Class SettingImage
     ''' Holds the preview's img element; callers read it after the dialog returns DialogResult.OK,
     ''' when btnOk_Click has set it to the document's first image.
     ''' </summary>
-    Public elemetImage As HtmlElement
+    Public elementImage As HtmlElement
     Dim elemet As HtmlElement
     Private Sub btnGetUrl_Click(sender As Object, e As EventArgs) Handles btnGetUrl.Click
         Try
             ' Emptying the body first leaves at most one image, so Images(0) in the OK and size
             ' handlers is always the one just built.
             contentMail.Document.Body.InnerHtml = Nothing
-            elemetImage = contentMail.Document.CreateElement("img")
+            elementImage = contentMail.Document.CreateElement("img")
             ' Width and height come from the text boxes now; later edits reach the preview through
             ' the TextChanged handlers.
-            elemetImage.SetAttribute("src", txtPath.Text.Trim())
-            elemetImage.SetAttribute("width", txtWidth.Text.Trim())
-            elemetImage.SetAttribute("height", txtHeight.Text.Trim())
-            contentMail.Document.Body.AppendChild(elemetImage)
+            elementImage.SetAttribute("src", txtPath.Text.Trim())
+            elementImage.SetAttribute("width", txtWidth.Text.Trim())
+            elementImage.SetAttribute("height", txtHeight.Text.Trim())
+            contentMail.Document.Body.AppendChild(elementImage)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Lỗi thao tác", MessageBoxButtons.OK)
         End Try
@@ -29,11 +29,11 @@ Public Class SettingImage
             ' file picker keeps the previous image.
             If (OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 contentMail.Document.Body.InnerHtml = Nothing
-                elemetImage = contentMail.Document.CreateElement("img")
-                elemetImage.SetAttribute("src", OpenFileDialog1.FileName)
-                elemetImage.SetAttribute("width", txtWidth.Text.Trim())
-                elemetImage.SetAttribute("height", txtHeight.Text.Trim())
-                contentMail.Document.Body.AppendChild(elemetImage)
+                elementImage = contentMail.Document.CreateElement("img")
+                elementImage.SetAttribute("src", OpenFileDialog1.FileName)
+                elementImage.SetAttribute("width", txtWidth.Text.Trim())
+                elementImage.SetAttribute("height", txtHeight.Text.Trim())
+                contentMail.Document.Body.AppendChild(elementImage)
                 txtPath.Text = OpenFileDialog1.FileName
             End If
         Catch ex As Exception
@@ -45,7 +45,7 @@ Public Class SettingImage
     Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
         ' A count of zero means neither load button has built an image, so the dialog stays open.
         If contentMail.Document.Images.Count > 0 Then
-            elemetImage = contentMail.Document.Images(0)
+            elementImage = contentMail.Document.Images(0)
             DialogResult = DialogResult.OK
             Close()
         Else
