@@ -4,7 +4,6 @@ Public Class SettingImage
     ''' when btnOk_Click has set it to the document's first image.
     ''' </summary>
     Public elementImage As HtmlElement
-    Dim elemet As HtmlElement
     Private Sub btnGetUrl_Click(sender As Object, e As EventArgs) Handles btnGetUrl.Click
         Try
             ' Emptying the body first leaves at most one image, so Images(0) in the OK and size
